@@ -1,0 +1,5 @@
+' PLACEHOLDER (issue 4)
+Public Class RechnenDialog
+    Inherits Form
+    Public cancel As Boolean
+End Class

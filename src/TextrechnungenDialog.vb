@@ -1,0 +1,4 @@
+' PLACEHOLDER (issue 7)
+Public Class TextrechnungenDialog
+    Inherits Form
+End Class
