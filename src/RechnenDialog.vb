@@ -1,5 +1,13 @@
-' PLACEHOLDER (issue 4)
 Public Class RechnenDialog
-    Inherits Form
-    Public cancel As Boolean
+    Public cancel As Boolean = True
+
+    Private Sub btnstart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnstart.Click
+        cancel = False
+        Me.Close()
+    End Sub
+
+    Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
+        cancel = True
+        Me.Close()
+    End Sub
 End Class
