@@ -65,7 +65,7 @@ Namespace Microsoft.Reporting.WinForms
             Dim schrift As New XFont("DejaVu Sans Mono", 10)
             Dim gfx As XGraphics = Nothing
             Dim y As Double = 0
-            For Each zeile As String In ErstelleZeilen()
+            For Each zeile As String In Umbrechen(ErstelleZeilen())
                 If gfx Is Nothing OrElse y > 790 Then
                     If gfx IsNot Nothing Then gfx.Dispose()
                     gfx = XGraphics.FromPdfPage(doc.AddPage())
@@ -98,6 +98,21 @@ Namespace Microsoft.Reporting.WinForms
                 End Select
             Next
             Return zeilen
+        End Function
+
+        ' For paper: lines longer than a page is wide (78 characters) are wrapped at spaces.
+        Friend Shared Function Umbrechen(ByVal zeilen As IEnumerable(Of String)) As List(Of String)
+            Dim ergebnis As New List(Of String)
+            For Each zeile As String In zeilen
+                Do While zeile.Length > 78
+                    Dim stelle As Integer = zeile.LastIndexOf(" "c, 78)
+                    If stelle <= 0 Then stelle = 78
+                    ergebnis.Add(zeile.Substring(0, stelle))
+                    zeile = zeile.Substring(stelle).TrimStart()
+                Loop
+                ergebnis.Add(zeile)
+            Next
+            Return ergebnis
         End Function
 
         Private Function LadeDefinition() As XElement
@@ -268,18 +283,19 @@ Namespace Microsoft.Reporting.WinForms
 
         Public Function PrintDialog() As DialogResult
             Dim dokument As New PrintDocument
+            Dim seite As List(Of String) = Global.Microsoft.Reporting.WinForms.LocalReport.Umbrechen(_zeilen)
             Dim naechste As Integer = 0
             AddHandler dokument.PrintPage,
                 Sub(sender As Object, e As PrintPageEventArgs)
                     Using schrift As New Font(FontFamily.GenericMonospace, 10)
                         Dim y As Single = e.MarginBounds.Top
-                        While naechste < _zeilen.Count AndAlso y + schrift.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
-                            e.Graphics.DrawString(_zeilen(naechste), schrift, Brushes.Black, e.MarginBounds.Left, y)
+                        While naechste < seite.Count AndAlso y + schrift.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
+                            e.Graphics.DrawString(seite(naechste), schrift, Brushes.Black, e.MarginBounds.Left, y)
                             y += schrift.GetHeight(e.Graphics)
                             naechste += 1
                         End While
                     End Using
-                    e.HasMorePages = naechste < _zeilen.Count
+                    e.HasMorePages = naechste < seite.Count
                 End Sub
             Using dialog As New System.Windows.Forms.PrintDialog With {.Document = dokument, .UseEXDialog = True}
                 Dim ergebnis As DialogResult = dialog.ShowDialog()
