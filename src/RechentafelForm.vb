@@ -246,7 +246,7 @@ Public Class RechentafelForm
             x = y
             y = rest
         Loop
-        Return a \ x * b
+        Return (a \ x) * b
     End Function
 
     Private Function ErzeugeZahl(Optional untergrenze As Integer = 1, Optional obergrenze As Integer = 10)
