@@ -212,7 +212,6 @@ Public Class RechentafelForm
                 Else
                     zelle.BackColor = System.Drawing.Color.Red
                 End If
-                zelle.ReadOnly = True
                 Ergebnisliste = Ergebnisliste & aufgabe & " " & zelle.Text & "   (richtig: " & zelle.Tag & ")" & vbCrLf
             Next
         Next
