@@ -58,8 +58,9 @@ Public Class TextrechnungenDialogTests
         ab.Show()
         ab.toolbtnRefresh.PerformClick()
         Dim bs As BindingSource = ab.ReportViewer1.LocalReport.DataSources.Last().Value
-        Dim zeilen = CType(bs.DataSource, Data.DataSet).Tables("dtTextrechnungen").Rows.Cast(Of Data.DataRow).Select(Function(r) r("colFrage") & "|" & r("colAntwort"))
-        Assert.Equal({"1) Wie viele Äpfel sind 3 und 4?|Es sind 7 Äpfel.", "2) Wie viel ist 5 mal 4?|Es sind 20."}, zeilen)
+        ' The sheet draws the problems in random order, so the numbering prefix "N) " is left out.
+        Dim zeilen = CType(bs.DataSource, Data.DataSet).Tables("dtTextrechnungen").Rows.Cast(Of Data.DataRow).Select(Function(r) Mid(r("colFrage"), 4) & "|" & r("colAntwort")).OrderBy(Function(z) z)
+        Assert.Equal({"Wie viel ist 5 mal 4?|Es sind 20.", "Wie viele Äpfel sind 3 und 4?|Es sind 7 Äpfel."}, zeilen)
     End Sub
 
     <Fact>
