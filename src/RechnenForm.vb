@@ -474,9 +474,10 @@ Public Class RechnenForm
                     Anzahlzehner = ZaehleVorkommen("#" & Zahl1.ToString & "#", "#" & Zahlenstring1)
 
                     ' This is the repeat quota per number: the task count / 10, rounded away from
-                    ' zero. 20 tasks give 2 and 25 give 3. The loop stops trying once the history
+                    ' zero, at least 1, as the quiz may have fewer than 5 tasks (demo: 3). 20 tasks give 2
+                    ' and 25 give 3. The loop stops trying once the history
                     ' already holds as many entries as there are tasks.
-                    Anzahlpunkt = Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero)
+                    Anzahlpunkt = Math.Max(1, Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero))
                     Do Until Anzahlzehner < Anzahlpunkt Or ZaehleVorkommen("#", Zahlenstring1) = _anzahlrechnungen
                         'also wird nur Zahl1 neu erzeugt.
                         Zahl1 = ErzeugeZahl(1, _zahlenbereich \ CInt(_reihen) + 1)
@@ -505,7 +506,7 @@ Public Class RechnenForm
 
                     Zahl1 = ErzeugeZahl(1, _zahlenbereich)
                     Anzahlzehner = ZaehleVorkommen("#" & Zahl1.ToString & "#", "#" & Zahlenstring1)
-                    Anzahlpunkt = Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero)
+                    Anzahlpunkt = Math.Max(1, Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero))
                     Do While GetPrimzahl() Or Zahl1 = Zahl1_old Or Anzahlzehner >= Anzahlpunkt
                         ' After 1000 draws, the repeat rules are dropped as soon as Zahl1 has one
                         ' of the factors 2, 3, 5 or 7.
@@ -519,7 +520,7 @@ Public Class RechnenForm
                     ' Jetzt wird überprüft, ob die erzeugte Zahl2 noch nicht so oft vorhanden ist.
                     Anzahlzehner = ZaehleVorkommen("#" & Zahl2.ToString & "#", "#" & Zahlenstring2)
 
-                    Anzahlpunkt = Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero)
+                    Anzahlpunkt = Math.Max(1, Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero))
                     Do While Not (Zahl1 Mod Zahl2 = 0) Or Zahl2 <= einsvohanden Or Anzahlzehner >= Anzahlpunkt
                         counter += 1
                         If counter > 100 Then
@@ -572,7 +573,7 @@ Public Class RechnenForm
                     Else
 
                         Anzahlzehner = ZaehleVorkommen("#" & (Zahl1 * _reihendiv).ToString & "#", "#" & Zahlenstring1)
-                        Anzahlpunkt = Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero)
+                        Anzahlpunkt = Math.Max(1, Math.Round(_anzahlrechnungen / 10, 0, MidpointRounding.AwayFromZero))
                         Do While Zahl1 * Zahl2 > _zahlenbereich Or Zahl1 = Zahl1_old Or Anzahlzehner > Anzahlpunkt Or Zahl1_old = Zahl1
                             Zahl1 = ErzeugeZahl(1, _zahlenbereich)
                             Anzahlzehner = ZaehleVorkommen("#" & (Zahl1 * _reihendiv).ToString & "#", "#" & Zahlenstring1)
