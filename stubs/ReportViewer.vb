@@ -262,13 +262,6 @@ Namespace Microsoft.Reporting.WinForms
             End Get
         End Property
 
-        ''' <summary>The lines shown by the last RefreshReport.</summary>
-        Public ReadOnly Property Zeilen As String()
-            Get
-                Return _zeilen.ToArray()
-            End Get
-        End Property
-
         ' A fresh LocalReport: no data sources, no definition, no parameters.
         Public Sub Reset()
             _localReport = New LocalReport

@@ -11,6 +11,11 @@ Public Class ArbeitsblattTests
         Return Text.Encoding.ASCII.GetString(bytes, 0, 5) & " " & mime & " " & endung
     End Function
 
+    ' The lines the sheet shows on screen.
+    Private Shared Function Angezeigt(ByVal viewer As Microsoft.Reporting.WinForms.ReportViewer) As String()
+        Return viewer.Controls.OfType(Of TextBox)().Single().Lines
+    End Function
+
     ' Each task "a op b = r" on the sheet; r is Nothing where the result is hidden.
     Private Shared Function Aufgaben(ByVal zeilen As IEnumerable(Of String)) As List(Of String())
         Return zeilen.SelectMany(Function(z) Aufgabe.Matches(z).Cast(Of Match)()).Select(Function(m) New String() {m.Groups(1).Value, m.Groups(2).Value, m.Groups(3).Value, If(m.Groups(5).Success, m.Groups(5).Value, Nothing)}).ToList()
@@ -35,7 +40,7 @@ Public Class ArbeitsblattTests
         Bei("ABForm", Sub(f As ABForm)
                           f.toolcomboErgebnis.Text = "mit Lösung"
                           f.toolcomboAnzahl.Text = "10"
-                          zeilen = f.ReportViewer1.Zeilen
+                          zeilen = Angezeigt(f.ReportViewer1)
                           pdfText = Pdf(f.ReportViewer1)
                           f.Close()
                       End Sub)
@@ -60,9 +65,9 @@ Public Class ArbeitsblattTests
         Bei("ABForm", Sub(f As ABForm)
                           f.toolbtnRefresh.PerformClick()
                           f.toolcomboErgebnis.Text = "mit Lösung"
-                          mit = Aufgaben(f.ReportViewer1.Zeilen)
+                          mit = Aufgaben(Angezeigt(f.ReportViewer1))
                           f.toolcomboErgebnis.Text = "ohne Lösung"
-                          ohne = Aufgaben(f.ReportViewer1.Zeilen)
+                          ohne = Aufgaben(Angezeigt(f.ReportViewer1))
                           f.Close()
                       End Sub)
         menue.btnAB.PerformClick()
@@ -82,7 +87,7 @@ Public Class ArbeitsblattTests
         Dim zeilen As String() = Nothing, pdfText As String = ""
         Bei("AB_TafelForm", Sub(f As AB_TafelForm)
                                 f.toolcomboErgebnis.Text = "mit Lösung"
-                                zeilen = f.ReportViewer1.Zeilen
+                                zeilen = Angezeigt(f.ReportViewer1)
                                 pdfText = Pdf(f.ReportViewer1)
                                 f.Close()
                             End Sub)
@@ -111,15 +116,15 @@ Public Class ArbeitsblattTests
         menue.txtName.Text = "Admin"
         Dim ohne As String() = Nothing, mit As String() = Nothing, pdfText As String = ""
         Bei("AB_TextForm", Sub(f As AB_TextForm)
-                               ohne = f.ReportViewer1.Zeilen
+                               ohne = Angezeigt(f.ReportViewer1)
                                f.toolcomboErgebnis.Text = "mit Lösung"
-                               mit = f.ReportViewer1.Zeilen
+                               mit = Angezeigt(f.ReportViewer1)
                                pdfText = Pdf(f.ReportViewer1)
                                f.Close()
                            End Sub)
         menue.btnAB.PerformClick()
 
-        Assert.Equal({"Übungsblatt", "1) Anna hat 3 Äpfel und bekommt 4 dazu.", "", "2) Tom hat 10 Euro und gibt 6 aus.", ""}, ohne)
+        Assert.Equal({"Übungsblatt", "1) Anna hat 3 Äpfel und bekommt 4 dazu.", "", "2) Tom hat 10 Euro und gibt 6 aus."}, ohne)
         Assert.Equal({"Übungsblatt", "1) Anna hat 3 Äpfel und bekommt 4 dazu.", "Anna hat 7 Äpfel.", "2) Tom hat 10 Euro und gibt 6 aus.", "Tom bleiben 4 Euro."}, mit)
         Assert.Equal("%PDF- application/pdf pdf", pdfText)
     End Sub
