@@ -442,7 +442,7 @@ Public Class TextrechnungenForm
             lblErgebnis.Text = "Richtig!"
         Else
             lblErgebnis.Text = "Leider falsch!"
-            If _richtigesergebnis Then lblErgebnis.Text = "Leider falsch! Richtig ist: " & Antwortmodell
+            If _richtigesergebnis Then lblErgebnis.Text = "Leider falsch! Richtig ist: " & Antwortmodell Else Ergebnissatz = ""
         End If
         lblAntwortsatz.Text = Ergebnissatz
         lblPunkte.Text = "Punkte: " & punkte

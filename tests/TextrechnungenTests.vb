@@ -55,21 +55,23 @@ Public Class TextrechnungenTests
     <Fact>
     Public Sub Alle_nimmt_Aufgaben_aus_jeder_Gruppendatei()
         Beginne()
-        Schreibe("RechenQuizTextrechnungen.txt", Aufgabe("A1", 1, "", ""), Aufgabe("A2", 2, "", ""))
-        Schreibe("RechenQuizTextrechnungen_Sachaufgaben.txt", Aufgabe("S3", 3, "", ""), Aufgabe("S4", 4, "", ""))
+        Schreibe("RechenQuizTextrechnungen.txt", Aufgabe("A1", 1, "", "Satz"), Aufgabe("A2", 2, "", "Satz"))
+        Schreibe("RechenQuizTextrechnungen_Sachaufgaben.txt", Aufgabe("S3", 3, "", "Satz"), Aufgabe("S4", 4, "", "Satz"))
         Dim quiz As New TextrechnungenForm("Alle", 4, "", False, False, 2)
         quiz.Show()
 
         Dim fragen As New List(Of String)
         While Not quiz.IsDisposed
             fragen.Add(quiz.lblFrage.Text)
-            quiz.txtErgebnis.Text = quiz.lblFrage.Text.Substring(1)
+            ' The first answer is wrong: with "Richtiges Ergebnis bei Fehler anzeigen" off, the answer sentence stays hidden.
+            quiz.txtErgebnis.Text = If(fragen.Count = 1, "0", quiz.lblFrage.Text.Substring(1))
             quiz.btnpruefen.PerformClick()
+            If fragen.Count = 1 Then Assert.Equal({"Leider falsch!", ""}, {quiz.lblErgebnis.Text, quiz.lblAntwortsatz.Text})
         End While
 
         Assert.Contains(fragen, Function(f) f.StartsWith("A"))
         Assert.Contains(fragen, Function(f) f.StartsWith("S"))
-        Assert.Equal("Du hast " & fragen.Count & " von " & fragen.Count & " richtig!", Meldungen(0).Split(vbCr)(0))
+        Assert.Equal("Du hast " & fragen.Count - 1 & " von " & fragen.Count & " richtig!", Meldungen(0).Split(vbCr)(0))
     End Sub
 
     <Fact>
