@@ -269,9 +269,15 @@ Namespace Microsoft.Reporting.WinForms
             _anzeige.Lines = New String() {}
         End Sub
 
+        ' As the real viewer: an error while laying out the report is shown in the viewer, not thrown.
         Public Sub RefreshReport()
-            _zeilen = _localReport.ErstelleZeilen()
-            _anzeige.Lines = _zeilen.ToArray()
+            Try
+                _zeilen = _localReport.ErstelleZeilen()
+                _anzeige.Lines = _zeilen.ToArray()
+            Catch ex As Exception
+                _zeilen = New List(Of String)
+                _anzeige.Text = ex.Message
+            End Try
         End Sub
 
         Public Function PrintDialog() As DialogResult
