@@ -164,6 +164,7 @@ Public Class FormTextrechnungen
 
         Dim myfiles As String
         For Each myfiles In My.Computer.FileSystem.GetFiles(Mid(filename, 1, InStrRev(filename, "\") - 1), FileIO.SearchOption.SearchTopLevelOnly, "*.txt")
+            myfiles = Path.GetFileName(myfiles)
             If InStr(myfiles, "Textrechnung") > 0 Then
                 If InStr(myfiles, "_") = 0 Then
                     gruppe = "Allgemein"

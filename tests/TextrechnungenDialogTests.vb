@@ -44,6 +44,8 @@ Public Class TextrechnungenDialogTests
         Assert.Equal({"Allgemein", "Tiere"}, neu.comboGruppe.Items.Cast(Of String))
         neu.comboGruppe.Text = "Tiere"
         Assert.Equal({"Frage B", "Frage C"}, neu.lstAufgaben.Items.Cast(Of String))
+        ' So does a new menu screen, from the file names alone (HOME holds a "_" in the test run).
+        Assert.Equal({"Alle", "Allgemein", "Tiere"}, New FormTextrechnungen().comboTextrechnungen.Items.Cast(Of String).OrderBy(Function(g) g))
     End Sub
 
     <Fact>
