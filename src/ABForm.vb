@@ -40,6 +40,7 @@ Public Class ABForm
     Private punkte As Integer
     Private Ergebnisliste As String
     Private zufallsGenerator As New System.Random
+    Private oDS As DataSet
 
     ''' <summary>
     ''' The arithmetic flags count as enabled only at the value 1. The addition and subtraction
@@ -96,7 +97,7 @@ Public Class ABForm
     End Sub
     Private Sub ErstelleReport()
         ' -- Neues DataSet erstellen
-        Dim oDS As New DataSet("dsRechnungen")
+        oDS = New DataSet("dsRechnungen")
 
         ' -- Neue Datatable und Spalten der Datatable
         ' anfügen
@@ -225,13 +226,13 @@ Public Class ABForm
         Dim anzahlrechnungsarten As Integer = _addition + _subtraktion + _division + _multiplikation
         ' Anzahl jeder einzelnen Rechnungsart wird festgestellt
         Dim i As Integer
+        _anzahladditionen = 0 : _anzahlsubtraktionen = 0 : _anzahldivisionen = 0 : _anzahlmultiplikationen = 0
         For i = 1 To _anzahlrechnungen
             i = i - 1
             If _addition = 1 And i + 1 <= _anzahlrechnungen Then _anzahladditionen += 1 : i += 1
             If _subtraktion = 1 And i + 1 <= _anzahlrechnungen Then _anzahlsubtraktionen += 1 : i += 1
             If _division = 1 And i + 1 <= _anzahlrechnungen Then _anzahldivisionen += 1 : i += 1
             If _multiplikation = 1 And i + 1 <= _anzahlrechnungen Then _anzahlmultiplikationen += 1 : i += 1
-            i += 1
         Next i
         Dim anzahl As Integer = _anzahladditionen + _anzahlsubtraktionen + _anzahldivisionen + _anzahlmultiplikationen
 
@@ -870,12 +871,13 @@ Public Class ABForm
         If toolcomboErgebnis.Text = "ohne Lösung" Then ErgebnisVisible = False
         Try
             Dim quelle As BindingSource = New BindingSource
-            quelle.DataSource = DsRechnungen
+            quelle.DataSource = oDS
             quelle.DataMember = "dtRechnungen"
             Dim rds As New Microsoft.Reporting.WinForms.ReportDataSource("dsRechnungen_dtRechnungen")
             rds.Value = quelle
 
 
+            Me.ReportViewer1.LocalReport.DataSources.Clear()
             Me.ReportViewer1.LocalReport.DataSources.Add(rds)
             Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "MathTest.AB.rdlc"
         Catch ex As Exception

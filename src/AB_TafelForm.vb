@@ -16,6 +16,7 @@ Public Class AB_TafelForm
     Dim gleich, punkte As Integer
     Dim Ergebnisliste As String
     Dim zufallsGenerator As New Random ' Zufallsgenerator
+    Dim dsReport As System.Data.DataSet
 
     Public Sub New(ByVal anzahlrechnungen As Integer, ByVal zahlenbereich As Integer, ByVal rechenart As Integer, ByVal Ueberschrift As String)
 
@@ -60,7 +61,7 @@ Public Class AB_TafelForm
 
 
     Private Sub ErstelleReport()
-        Dim dsReport As New System.Data.DataSet("dsRechnungen")
+        dsReport = New System.Data.DataSet("dsRechnungen")
         Dim dtRechentafel As System.Data.DataTable = dsReport.Tables.Add("dtRechentafel")
         Dim toCsv As Boolean
         Dim strdtString As String
@@ -633,10 +634,11 @@ Public Class AB_TafelForm
         Try
 
             Dim Rechentafel As New System.Windows.Forms.BindingSource
-            Rechentafel.DataSource = DsRechnungen
+            Rechentafel.DataSource = dsReport
             Rechentafel.DataMember = "dtRechentafel"
             Dim dsRechentafel As New ReportDataSource("dsRechnungen_dtRechentafel")
             dsRechentafel.Value = Rechentafel
+            Me.ReportViewer1.LocalReport.DataSources.Clear()
             Me.ReportViewer1.LocalReport.DataSources.Add(dsRechentafel)
             Me.ReportViewer1.LocalReport.ReportEmbeddedResource =
                  "MathTest.AB_Tafel.rdlc"

@@ -29,6 +29,7 @@ Public Class AB_TextForm
     Dim AnzahlBeantwortet As Integer
     Dim Ergebnisliste As String
     Private Shared _zufall As New System.Random
+    Private ds As DataSet
 
 #Region "Constructor und Form Load"
     ''' <summary>
@@ -73,7 +74,7 @@ Public Class AB_TextForm
     Private Sub ErstelleReport()
         Dim number As Integer = 0
 
-        Dim ds As New DataSet("dsRechnungen")
+        ds = New DataSet("dsRechnungen")
         Dim dt As DataTable = ds.Tables.Add("dtTextrechnungen")
         dt.Clear()
         dt.Columns.Add(New DataColumn("colFrage", GetType(String)))
@@ -174,10 +175,14 @@ Public Class AB_TextForm
             ' draw one at a time.
             rest = _anzahlrechnungen - zaehler
 
+            Dim vorher As Integer = 0
             Try
                 If rest > 0 Then
-                    While rest > 0
-                        For i = 0 To myfiles.Count
+                    ' A pass over all files that draws nothing ends this: the first pass may have counted
+                    ' entries that are taken by now, such as the same problem in two files.
+                    While rest > 0 And rest <> vorher
+                        vorher = rest
+                        For i = 0 To myfiles.Count - 1
                             _myarray.Clear()
                             ' Draws one question from each file in turn. A file with nothing left
                             ' returns 0 and does not lower rest.
@@ -198,7 +203,7 @@ Public Class AB_TextForm
             ' files are mixed. _hilfliste ends empty.
             While _hilfliste.Count > 0
 
-                i = ErzeugeZahl(0, _hilfliste.Count - 1)
+                i = ErzeugeZahl(0, _hilfliste.Count)
                 str = _hilfliste(i)
                 _hilfliste.RemoveAt(i)
                 _frageliste.Add(str)
@@ -219,7 +224,7 @@ Public Class AB_TextForm
 
                 While _hilfliste.Count > 0
 
-                    i = ErzeugeZahl(0, _hilfliste.Count - 1)
+                    i = ErzeugeZahl(0, _hilfliste.Count)
                     str = _hilfliste(i)
                     _hilfliste.RemoveAt(i)
                     _frageliste.Add(str)
@@ -288,7 +293,7 @@ Public Class AB_TextForm
                     End If
                 Else
                     Try
-                        If _hilfliste.Contains(Zeile) = False Then
+                        If Zeile <> "" And _hilfliste.Contains(Zeile) = False Then
                             Me._myarray.Add(Zeile)
                         End If
                     Catch ex As Exception
@@ -319,7 +324,7 @@ Public Class AB_TextForm
             Do While _hilfliste.Count < _anzahlrechnungen
                 Try
                     'Erstelle Fragenliste mit Zufallsauswahl
-                    For i = 0 To _myarray.Count - 1
+                    For i = _myarray.Count - 1 To 0 Step -1
 
 
                         'Jede Zahl hat 50% Wahrscheinlichkeit
@@ -353,7 +358,7 @@ Public Class AB_TextForm
 
                 End Try
 
-                If j >= anzahl Then
+                If j > anzahl Then
                     Exit Do
                 End If
             Loop
@@ -393,7 +398,7 @@ Public Class AB_TextForm
                     End If
                 Else
                     Try
-                        _myarray.Add(Zeile)
+                        If Zeile <> "" Then _myarray.Add(Zeile)
                     Catch ex As Exception
 
                     End Try
@@ -416,12 +421,12 @@ Public Class AB_TextForm
             Next i
         Else
 
-            ' Each pass offers every remaining entry with a 50% chance, so picks keep their file
-            ' order within a pass and are not shuffled afterwards.
+            ' Each pass offers every remaining entry with a 50% chance, from the last to the first,
+            ' so that a pick taken out does not move the next one; picks are not shuffled afterwards.
             Do While _frageliste.Count < _anzahlrechnungen
                 Try
                     'Erstelle Fragenliste mit Zufallsauswahl
-                    For i = 0 To _myarray.Count - 1
+                    For i = _myarray.Count - 1 To 0 Step -1
                         'Jede Zahl hat 50% Wahrscheinlichkeit
                         If ErzeugeZahl(0, 100) > 49 Then
                             If j < _anzahlrechnungen Then
@@ -603,10 +608,11 @@ Public Class AB_TextForm
         If toolcomboErgebnis.Text = "ohne Lösung" Then ergebnis = False
         Try
             Dim bs As New BindingSource()
-            bs.DataSource = DsRechnungen
+            bs.DataSource = ds
             bs.DataMember = "dtTextrechnungen"
             Dim cds As New ReportDataSource("dsRechnungen_dtTextrechnungen")
             cds.Value = bs
+            ReportViewer1.LocalReport.DataSources.Clear()
             ReportViewer1.LocalReport.DataSources.Add(cds)
             ReportViewer1.LocalReport.ReportEmbeddedResource = "MathTest.AB_Text.rdlc"
         Catch ex As Exception

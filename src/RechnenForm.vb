@@ -210,7 +210,6 @@ Public Class RechnenForm
             If _subtraktion = 1 And i + 1 <= _anzahlrechnungen Then _anzahlsubtraktionen += 1 : i += 1
             If _division = 1 And i + 1 <= _anzahlrechnungen Then _anzahldivisionen += 1 : i += 1
             If _multiplikation = 1 And i + 1 <= _anzahlrechnungen Then _anzahlmultiplikationen += 1 : i += 1
-            i += 1
         Next i
         Dim anzahl As Integer = _anzahladditionen + _anzahlsubtraktionen + _anzahldivisionen + _anzahlmultiplikationen
 

@@ -106,10 +106,14 @@ Public Class TextrechnungenForm
             ' draw one at a time.
             rest = _anzahlrechnungen - zaehler
 
+            Dim vorher As Integer = 0
             Try
                 If rest > 0 Then
-                    While rest > 0
-                        For i = 0 To myfiles.Count
+                    ' A pass over all files that draws nothing ends this: the first pass may have counted
+                    ' entries that are taken by now, such as the same problem in two files.
+                    While rest > 0 And rest <> vorher
+                        vorher = rest
+                        For i = 0 To myfiles.Count - 1
                             _myarray.Clear()
                             ' Draws one question from each file in turn. A file with nothing left
                             ' returns 0 and does not lower rest.
@@ -130,7 +134,7 @@ Public Class TextrechnungenForm
             ' files are mixed. _hilfliste ends empty.
             While _hilfliste.Count > 0
 
-                i = ErzeugeZahl(0, _hilfliste.Count - 1)
+                i = ErzeugeZahl(0, _hilfliste.Count)
                 str = _hilfliste(i)
                 _hilfliste.RemoveAt(i)
                 _frageliste.Add(str)
@@ -151,7 +155,7 @@ Public Class TextrechnungenForm
 
                 While _hilfliste.Count > 0
 
-                    i = ErzeugeZahl(0, _hilfliste.Count - 1)
+                    i = ErzeugeZahl(0, _hilfliste.Count)
                     str = _hilfliste(i)
                     _hilfliste.RemoveAt(i)
                     _frageliste.Add(str)
@@ -220,7 +224,7 @@ Public Class TextrechnungenForm
                     End If
                 Else
                     Try
-                        If _hilfliste.Contains(Zeile) = False Then
+                        If Zeile <> "" And _hilfliste.Contains(Zeile) = False Then
                             Me._myarray.Add(Zeile)
                         End If
                     Catch ex As Exception
@@ -251,7 +255,7 @@ Public Class TextrechnungenForm
             Do While _hilfliste.Count < _anzahlrechnungen
                 Try
                     'Erstelle Fragenliste mit Zufallsauswahl
-                    For i = 0 To _myarray.Count - 1
+                    For i = _myarray.Count - 1 To 0 Step -1
 
 
                         'Jede Zahl hat 50% Wahrscheinlichkeit
@@ -285,7 +289,7 @@ Public Class TextrechnungenForm
 
                 End Try
 
-                If j >= anzahl Then
+                If j > anzahl Then
                     Exit Do
                 End If
             Loop
@@ -325,7 +329,7 @@ Public Class TextrechnungenForm
                     End If
                 Else
                     Try
-                        _myarray.Add(Zeile)
+                        If Zeile <> "" Then _myarray.Add(Zeile)
                     Catch ex As Exception
 
                     End Try
@@ -348,12 +352,12 @@ Public Class TextrechnungenForm
             Next i
         Else
 
-            ' Each pass offers every remaining entry with a 50% chance, so picks keep their file
-            ' order within a pass and are not shuffled afterwards.
+            ' Each pass offers every remaining entry with a 50% chance, from the last to the first,
+            ' so that a pick taken out does not move the next one; picks are not shuffled afterwards.
             Do While _frageliste.Count < _anzahlrechnungen
                 Try
                     'Erstelle Fragenliste mit Zufallsauswahl
-                    For i = 0 To _myarray.Count - 1
+                    For i = _myarray.Count - 1 To 0 Step -1
                         'Jede Zahl hat 50% Wahrscheinlichkeit
                         If ErzeugeZahl(0, 100) > 49 Then
                             If j < _anzahlrechnungen Then

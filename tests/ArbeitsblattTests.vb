@@ -61,17 +61,20 @@ Public Class ArbeitsblattTests
         Dim menue As New FormGrundrechnungsarten
         menue.Show()
         menue.txtName.Text = "Admin"
-        Dim mit As List(Of String()) = Nothing, ohne As List(Of String()) = Nothing
+        Dim mit As List(Of String()) = Nothing, ohne As List(Of String()) = Nothing, quellen As Integer
         Bei("ABForm", Sub(f As ABForm)
                           f.toolbtnRefresh.PerformClick()
                           f.toolcomboErgebnis.Text = "mit Lösung"
                           mit = Aufgaben(Angezeigt(f.ReportViewer1))
                           f.toolcomboErgebnis.Text = "ohne Lösung"
                           ohne = Aufgaben(Angezeigt(f.ReportViewer1))
+                          quellen = f.ReportViewer1.LocalReport.DataSources.Count
                           f.Close()
                       End Sub)
         menue.btnAB.PerformClick()
 
+        ' Switching the answers shows the same sheet again, from its one data source.
+        Assert.Equal(1, quellen)
         Assert.Equal(3, mit.Count)
         Assert.All(mit, Sub(a) Assert.NotNull(a(3)))
         Assert.Equal(mit.Select(Function(a) a(0) & a(1) & a(2)), ohne.Select(Function(a) a(0) & a(1) & a(2)))
@@ -84,15 +87,17 @@ Public Class ArbeitsblattTests
         Dim menue As New FormRechentafel
         menue.Show()
         menue.txtName.Text = "Admin"
-        Dim zeilen As String() = Nothing, pdfText As String = ""
+        Dim zeilen As String() = Nothing, pdfText As String = "", quellen As Integer
         Bei("AB_TafelForm", Sub(f As AB_TafelForm)
                                 f.toolcomboErgebnis.Text = "mit Lösung"
                                 zeilen = Angezeigt(f.ReportViewer1)
+                                quellen = f.ReportViewer1.LocalReport.DataSources.Count
                                 pdfText = Pdf(f.ReportViewer1)
                                 f.Close()
                             End Sub)
         menue.btnAB.PerformClick()
 
+        Assert.Equal(1, quellen)
         Assert.Equal(4, zeilen.Length)
         Assert.Equal("Übungsblatt", zeilen(0))
         Dim kopf As String() = zeilen(1).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
@@ -114,11 +119,12 @@ Public Class ArbeitsblattTests
         Dim menue As New FormTextrechnungen
         menue.Show()
         menue.txtName.Text = "Admin"
-        Dim ohne As String() = Nothing, mit As String() = Nothing, pdfText As String = ""
+        Dim ohne As String() = Nothing, mit As String() = Nothing, pdfText As String = "", quellen As Integer
         Bei("AB_TextForm", Sub(f As AB_TextForm)
                                ohne = Angezeigt(f.ReportViewer1)
                                f.toolcomboErgebnis.Text = "mit Lösung"
                                mit = Angezeigt(f.ReportViewer1)
+                               quellen = f.ReportViewer1.LocalReport.DataSources.Count
                                pdfText = Pdf(f.ReportViewer1)
                                f.Close()
                            End Sub)
@@ -126,6 +132,42 @@ Public Class ArbeitsblattTests
 
         Assert.Equal({"Übungsblatt", "1) Anna hat 3 Äpfel und bekommt 4 dazu.", "", "2) Tom hat 10 Euro und gibt 6 aus."}, ohne)
         Assert.Equal({"Übungsblatt", "1) Anna hat 3 Äpfel und bekommt 4 dazu.", "Anna hat 7 Äpfel.", "2) Tom hat 10 Euro und gibt 6 aus.", "Tom bleiben 4 Euro."}, mit)
+        Assert.Equal(1, quellen)
         Assert.Equal("%PDF- application/pdf pdf", pdfText)
+    End Sub
+
+    <Fact>
+    Public Sub Neu_erstellen_verteilt_die_Aufgaben_jedes_Mal_gleich_auf_die_Rechnungsarten()
+        Beginne()
+        Dim menue As New FormGrundrechnungsarten
+        menue.Show()
+        menue.txtName.Text = "Admin"
+        menue.checkmultiplikation.Checked = False
+        menue.checkdivision.Checked = False
+        Dim arten As String() = Nothing
+        Bei("ABForm", Sub(f As ABForm)
+                          f.toolcomboAnzahl.Text = "10"
+                          For i As Integer = 1 To 10
+                              f.toolbtnRefresh.PerformClick()
+                          Next
+                          arten = Aufgaben(Angezeigt(f.ReportViewer1)).Select(Function(a) a(1)).ToArray()
+                          f.Close()
+                      End Sub)
+        menue.btnAB.PerformClick()
+
+        Assert.Equal({5, 5}, {arten.Count(Function(a) a = "+"), arten.Count(Function(a) a = "-")})
+    End Sub
+
+    <Fact>
+    Public Sub Alle_fuellt_aus_der_groesseren_Gruppe_auf()
+        Beginne()
+        Directory.CreateDirectory(Ordner())
+        File.WriteAllText(Path.Combine(Ordner(), "RechenQuizTextrechnungen.txt"), String.Join(vbLf & vbLf,
+            Enumerable.Range(1, 4).Select(Function(i) "#Angabe:Frage " & i & vbLf & "#Lösung:" & i & vbLf & "#Antwort:_" & vbLf & "#Antwortsatz:Satz")))
+        File.WriteAllText(Path.Combine(Ordner(), "RechenQuizTextrechnungen_Tiere.txt"), "#Angabe:Frage 5" & vbLf & "#Lösung:5" & vbLf & "#Antwort:_" & vbLf & "#Antwortsatz:Satz")
+        ' 5 over two groups: 2 each, but "Tiere" has only 1, so "Allgemein" has to give two more.
+        Dim ab As New AB_TextForm("Alle", 5, 2, "Übungsblatt")
+
+        Assert.Equal({"1) ", "2) ", "3) ", "4) ", "5) "}, Angezeigt(ab.ReportViewer1).Where(Function(z) z.Contains(") Frage ")).Select(Function(z) z.Substring(0, 3)))
     End Sub
 End Class

@@ -55,9 +55,10 @@ Public Class TextrechnungenTests
     <Fact>
     Public Sub Alle_nimmt_Aufgaben_aus_jeder_Gruppendatei()
         Beginne()
-        Schreibe("RechenQuizTextrechnungen.txt", Aufgabe("A1", 1, "", "Satz"), Aufgabe("A2", 2, "", "Satz"))
-        Schreibe("RechenQuizTextrechnungen_Sachaufgaben.txt", Aufgabe("S3", 3, "", "Satz"), Aufgabe("S4", 4, "", "Satz"))
-        Dim quiz As New TextrechnungenForm("Alle", 4, "", False, False, 2)
+        Schreibe("RechenQuizTextrechnungen.txt", Aufgabe("A1", 1, "", "Satz"), Aufgabe("A2", 2, "", "Satz"), Aufgabe("A3", 3, "", "Satz"), Aufgabe("A4", 4, "", "Satz"))
+        Schreibe("RechenQuizTextrechnungen_Sachaufgaben.txt", Aufgabe("S5", 5, "", "Satz"))
+        ' 2 a group, but the group Sachaufgaben has only 1: Allgemein gives the other two.
+        Dim quiz As New TextrechnungenForm("Alle", 5, "", False, False, 2)
         quiz.Show()
 
         Dim fragen As New List(Of String)
@@ -69,6 +70,7 @@ Public Class TextrechnungenTests
             If fragen.Count = 1 Then Assert.Equal({"Leider falsch!", ""}, {quiz.lblErgebnis.Text, quiz.lblAntwortsatz.Text})
         End While
 
+        Assert.Equal(5, fragen.Count)
         Assert.Contains(fragen, Function(f) f.StartsWith("A"))
         Assert.Contains(fragen, Function(f) f.StartsWith("S"))
         Assert.Equal("Du hast " & fragen.Count - 1 & " von " & fragen.Count & " richtig!", Meldungen(0).Split(vbCr)(0))
