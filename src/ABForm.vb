@@ -346,9 +346,9 @@ Public Class ABForm
                     Zahlenstring1 &= ""
                     'die Zahl1 sollte so eingestellt werden, das zur Zahl2 nur noch die Hälfte des
                     'Zahlenbereichs hinzukommt.
-                    If _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Then
+                    Do While _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Or Zahl1 = Zahl1_old
                         Zahl1 = ErzeugeZahl(1, Math.Round(_zahlenbereich / 2, 0))
-                    End If
+                    Loop
                     'Hier wird die 2. Zahl erzeugt. die Zahl2 sollte kleiner sein als die Differenz der 1. Zahl
                     'mit dem Zahlenbereich.
                     Zahl2 = ErzeugeZahl(1, _zahlenbereich - Zahl1)
@@ -536,6 +536,7 @@ Public Class ABForm
                             Exit Do
                         End If
                         Zahl1 = ErzeugeZahl(1, _zahlenbereich)
+                        Anzahlzehner = ZaehleVorkommen("#" & Zahl1.ToString & "#", "#" & Zahlenstring1)
                         zaehlervor += 1
                     Loop
                     ' Jetzt wird überprüft, ob die erzeugte Zahl2 noch nicht so oft vorhanden ist.
@@ -694,7 +695,7 @@ Public Class ABForm
         Select Case _zahlengott
             Case False
                 Select Case zeit
-                    ' In the normal table, times 21 to 25 give 4 points and times of 26 or more
+                    ' In the normal table, times 21 to 25 give 4 points, 26 to 30 give 2 and 31 or more
                     ' give 1. _zahlengott selects the stricter table.
                     Case Is < 5
                         punkte = 10
@@ -708,7 +709,7 @@ Public Class ABForm
                         punkte = 6
                     Case Is < 26
                         punkte = 4
-                    Case Is < 26
+                    Case Is < 31
                         punkte = 2
                     Case Else
                         punkte = 1

@@ -204,10 +204,10 @@ Public Class AB_TafelForm
                 Do Until Zahl2 <> Zahl2_old And Zahl1 <> Zahl2 And Zahl1 + Zahl2 <= _zahlenbereich And Anz <> Anz2 And Zahl2 > einsvohanden
                     Zahlenstring1 = Zahlenstring1 & ""
                     ' Math.Round rounds halves to even: range 15 gives 8, range 20 gives 10. With
-                    ' range 20, a Zahl1 above 10 is redrawn from 1 to 9.
-                    If _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Then
+                    ' range 20, a Zahl1 above 10 is redrawn from 1 to 9 until it differs from Zahl1_old.
+                    Do While _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Or Zahl1 = Zahl1_old
                         Zahl1 = ErzeugeZahl(1, Math.Round(_zahlenbereich / 2, 0))
-                    End If
+                    Loop
                     Zahl2 = ErzeugeZahl(1, _zahlenbereich - Zahl1)
                     Anz = Anz + 1
                 Loop
@@ -321,7 +321,7 @@ Public Class AB_TafelForm
 
     End Function
     ''' <summary>
-    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 30 gives 1.
+    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 31 gives 1.
     ''' With _zahlengott the bands are tighter, so 3 gives 8 and 7 gives 4.
     ''' </summary>
     Private Function Zeitpunkte(zeit As Integer)
@@ -343,7 +343,7 @@ Public Class AB_TafelForm
                     pkt = 6
                 Case Is < 26
                     pkt = 4
-                Case Is < 26
+                Case Is < 31
                     pkt = 2
                 Case Else
                     pkt = 1
@@ -403,11 +403,11 @@ Public Class AB_TafelForm
                 x = x + 1
                 stelle = InStr(zahlenstring, zahl)
                 restmenge = zahlenstring
-                zahlenstring = Mid(zahlenstring, stelle + Len(zahl.ToString) - 1)
+                zahlenstring = Mid(zahlenstring, stelle + Math.Max(Len(zahl.ToString) - 1, 1))
 
                 Do Until InStr(zahlenstring, zahl) = 0
                     x = x + 1
-                    zahlenstring = Mid(zahlenstring, InStr(zahlenstring, zahl) + Len(zahl.ToString) - 1)
+                    zahlenstring = Mid(zahlenstring, InStr(zahlenstring, zahl) + Math.Max(Len(zahl.ToString) - 1, 1))
                     If x > 1000 Then
                         Exit Do
                     End If

@@ -45,6 +45,7 @@ Public Class FormGrundrechnungsarten
         Dim hilfe As HilfeDialog
         hilfe = New HilfeDialog
         hilfe.ShowDialog(Me)
+        hilfe.Dispose()
     End Sub
     Private Sub btnTextfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTextfile.Click
         Dim selectedfilename, name As String

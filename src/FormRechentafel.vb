@@ -43,6 +43,7 @@ Public Class FormRechentafel
 
         hilfe_popup = New HilfeDialog
         hilfe_popup.ShowDialog(Me)
+        hilfe_popup.Dispose()
     End Sub
 
     ''' <summary>

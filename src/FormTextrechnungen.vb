@@ -23,6 +23,7 @@ Public Class FormTextrechnungen
     Private Sub btnInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInfo.Click
         Dim dlgHilfe As New HilfeDialog
         dlgHilfe.ShowDialog(Me)
+        dlgHilfe.Dispose()
     End Sub
 
     Private Sub btnTextfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTextfile.Click

@@ -44,7 +44,7 @@ Public Class HilfeDialog
             txtCode.Text = "Demo: " & dName
         End If
 
-        Label2.Text = "RechenQuiz V" & Mid(My.Application.Info.Version.ToString, 1, 3)
+        Label2.Text = "RechenQuiz V" & My.Application.Info.Version.ToString(2)
 
     End Sub
 

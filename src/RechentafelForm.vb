@@ -298,9 +298,9 @@ Public Class RechentafelForm
                 ' stay within _zahlenbereich.
                 Do Until Zahl2 <> Zahl2_old And Zahl1 <> Zahl2 And Zahl1 + Zahl2 <= _zahlenbereich And Anz <> Anz2 And Zahl2 > einsvohanden
                     Zahlenstring1 = Zahlenstring1 & ""
-                    If _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Then
+                    Do While _zahlenbereich - Zahl1 < Math.Round(_zahlenbereich / 2, 0) Or Zahl1 = Zahl1_old
                         Zahl1 = ErzeugeZahl(1, Math.Round(_zahlenbereich / 2, 0))
-                    End If
+                    Loop
                     Zahl2 = ErzeugeZahl(1, _zahlenbereich - Zahl1)
                     Anz = Anz + 1
                 Loop
@@ -394,7 +394,7 @@ Public Class RechentafelForm
 
     End Function
     ''' <summary>
-    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 30 gives 1.
+    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 31 gives 1.
     ''' With _zahlengott the bands are tighter, so 3 gives 8 and 7 gives 4.
     ''' </summary>
     Private Function Zeitpunkte(zeit As Integer)
@@ -416,7 +416,7 @@ Public Class RechentafelForm
                     pkt = 6
                 Case Is < 26
                     pkt = 4
-                Case Is < 26
+                Case Is < 31
                     pkt = 2
                 Case Else
                     pkt = 1

@@ -477,7 +477,7 @@ Public Class TextrechnungenForm
     End Sub
 
     ''' <summary>
-    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 30 gives 1.
+    ''' This turns zeit into 10 down to 1 points. Normally 3 gives 10, 12 gives 7 and 31 gives 1.
     ''' With _zahlengott the bands are tighter, so 3 gives 8 and 7 gives 4.
     ''' </summary>
     Private Function Zeitpunkte(ByVal zeit As Integer)
@@ -486,7 +486,7 @@ Public Class TextrechnungenForm
         Select Case _zahlengott
             Case False
                 Select Case zeit
-                    ' In the normal table, times 21 to 25 give 4 points and times of 26 or more
+                    ' In the normal table, times 21 to 25 give 4 points, 26 to 30 give 2 and 31 or more
                     ' give 1. _zahlengott selects the stricter table.
                     Case Is < 5
                         punkte = 10
@@ -500,7 +500,7 @@ Public Class TextrechnungenForm
                         punkte = 6
                     Case Is < 26
                         punkte = 4
-                    Case Is < 26
+                    Case Is < 31
                         punkte = 2
                     Case Else
                         punkte = 1
