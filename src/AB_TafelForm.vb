@@ -54,7 +54,7 @@ Public Class AB_TafelForm
     End Sub
 
 
-    Private Sub ABForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub AB_TafelForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub
@@ -63,7 +63,7 @@ Public Class AB_TafelForm
     Private Sub ErstelleReport()
         dsReport = New System.Data.DataSet("dsRechnungen")
         Dim dtRechentafel As System.Data.DataTable = dsReport.Tables.Add("dtRechentafel")
-        Dim toCsv As Boolean
+        Dim ErgebnisVisible As Boolean
         Dim strdtString As String
 
         Dim Rechnung As String = ""
@@ -123,10 +123,10 @@ Public Class AB_TafelForm
         Catch ex As Exception
         End Try
 
-        toCsv = True
+        ErgebnisVisible = True
         ' Any text other than exactly "ohne Lösung" shows the answers.
         If toolcomboErgebnis.Text = "ohne Lösung" Then
-            toCsv = False
+            ErgebnisVisible = False
         End If
 
 
@@ -135,7 +135,7 @@ Public Class AB_TafelForm
             ' swallowed and RefreshReport still runs.
             Dim parameters(7) As ReportParameter
 
-            parameters(0) = New ReportParameter("repResultVisible", toCsv)
+            parameters(0) = New ReportParameter("repResultVisible", ErgebnisVisible)
             parameters(1) = New ReportParameter("repUeberschift", tooltxtHeader.Text)
             parameters(2) = New ReportParameter("repRechenart", strRechnungsart.ToString)
             parameters(3) = New ReportParameter("rep1", rep1.ToString)
@@ -275,20 +275,20 @@ Public Class AB_TafelForm
     ''' </summary>
     Private Function GetPrimzahl() As Boolean
         Dim i As Integer
-        Dim boolTeilbar As Boolean = True
+        Dim Primzahl As Boolean = True
         i = 0
         Select Case i
             Case Zahl1 Mod 2
                 'Modulo 2 ergibt ohne Restbetrag zahl1 ist geradenzahl
-                boolTeilbar = False
+                Primzahl = False
             Case Zahl1 Mod 3
-                boolTeilbar = False
+                Primzahl = False
             Case Zahl1 Mod 5
-                boolTeilbar = False
+                Primzahl = False
             Case Zahl1 Mod 7
-                boolTeilbar = False
+                Primzahl = False
         End Select
-        Return boolTeilbar
+        Return Primzahl
     End Function
 
     ''' <summary>
@@ -542,27 +542,27 @@ Public Class AB_TafelForm
         Try
 
             'Erstellt den Namen der Datei
-            Dim testNeuerName As String = ""
-            Dim testErgebnis As String = ""
+            Dim NeuerName As String = ""
+            Dim Ergebnis As String = ""
             Select Case _rechenart
                 Case 1
-                    testNeuerName = "Add_"
+                    NeuerName = "Add_"
                 Case 2
-                    testNeuerName = "Sub_"
+                    NeuerName = "Sub_"
                 Case 3
-                    testNeuerName = "Multi_"
+                    NeuerName = "Multi_"
             End Select
 
             ' The count serves as both dimensions, so 3 tasks give "3x3".
-            testNeuerName = testNeuerName & _anzahlrechnungen.ToString & "x" & _anzahlrechnungen.ToString
+            NeuerName = NeuerName & _anzahlrechnungen.ToString & "x" & _anzahlrechnungen.ToString
 
             If toolcomboErgebnis.Text = "mit Lösung" Then
-                testErgebnis = "L_"
+                Ergebnis = "L_"
             Else
-                testErgebnis = "oL_"
+                Ergebnis = "oL_"
             End If
 
-            Dim filename As String = "AB_Rechentafel_" & testNeuerName & "_" & tooltxtHeader.Text & "_" & testErgebnis &
+            Dim filename As String = "AB_Rechentafel_" & NeuerName & "_" & tooltxtHeader.Text & "_" & Ergebnis &
                      Today.ToShortDateString & ".pdf"
 
             Dim strPDFDestination As String = ""
@@ -623,11 +623,11 @@ Public Class AB_TafelForm
     ''' only repResultVisible follows the selection.
     ''' </summary>
     Private Sub toolcomboErgebnis_Click(sender As Object, e As EventArgs) Handles toolcomboErgebnis.SelectedIndexChanged
-        Dim toCsv As Boolean
+        Dim ErgebnisVisible As Boolean
 
-        toCsv = True
+        ErgebnisVisible = True
         If toolcomboErgebnis.Text = "ohne Lösung" Then
-            toCsv = False
+            ErgebnisVisible = False
         End If
 
 
@@ -647,7 +647,7 @@ Public Class AB_TafelForm
         Try
             Dim parameters(7) As ReportParameter
 
-            parameters(0) = New ReportParameter("repResultVisible", toCsv)
+            parameters(0) = New ReportParameter("repResultVisible", ErgebnisVisible)
             parameters(1) = New ReportParameter("repUeberschift", tooltxtHeader.Text)
             parameters(2) = New ReportParameter("repRechenart", strRechnungsart.ToString)
             parameters(3) = New ReportParameter("rep1", rep1.ToString)

@@ -64,7 +64,7 @@ Public Class AB_TextForm
         toolcomboAnzahl.Text = _anzahlrechnungen.ToString()
     End Sub
 
-    Private Sub ABForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AB_TextForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub

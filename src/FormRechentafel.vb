@@ -79,7 +79,7 @@ Public Class FormRechentafel
         Dim zahlenbereich As Integer = 10
         Dim rechenzeichen As String
         Dim rechentafelblatt As RechentafelForm
-        Dim rechenraten As RechnenDialog
+        Dim rechndialog As RechnenDialog
 
         'Rechnungsarteninfos
         Try
@@ -88,9 +88,9 @@ Public Class FormRechentafel
         Catch ex As Exception
         End Try
 
-        rechenraten = New RechnenDialog
-        rechenraten.ShowDialog(Me)
-        If rechenraten.cancel = True Then
+        rechndialog = New RechnenDialog
+        rechndialog.ShowDialog(Me)
+        If rechndialog.cancel = True Then
 
         Else
             rechenart = ""

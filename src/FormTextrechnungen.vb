@@ -32,10 +32,10 @@ Public Class FormTextrechnungen
         If Len(Name) = 0 Then
             Name = "Fremder"
         End If
-        Dim myFolder As String
+        Dim myFile As String
         Try
-            myFolder = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments(), "RechenQuiz\RechenQuizErgebnisliste_" + Name + ".txt")
-            Process.Start(myFolder)
+            myFile = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments(), "RechenQuiz\RechenQuizErgebnisliste_" + Name + ".txt")
+            Process.Start(myFile)
         Catch ex As Exception
             MessageBox.Show("Keine Datei vorhanden. Versuche es mit einem anderen Namen ('Dein Name')!", "Fehler")
             txtName.Focus()
@@ -55,8 +55,8 @@ Public Class FormTextrechnungen
 
         If dlgRechnen.cancel Then Exit Sub
 
-        Dim dlgRechnungsarten As New TextrechnungenForm(comboTextrechnungen.Text, count, txtName.Text, CBool(checkrichtigesergebnis.CheckState), CBool(checkzahlengott.CheckState), comboTextrechnungen.Items.Count - 1)
-        dlgRechnungsarten.Show()
+        Dim dlgTextrechnungen As New TextrechnungenForm(comboTextrechnungen.Text, count, txtName.Text, CBool(checkrichtigesergebnis.CheckState), CBool(checkzahlengott.CheckState), comboTextrechnungen.Items.Count - 1)
+        dlgTextrechnungen.Show()
         Me.Close()
     End Sub
 

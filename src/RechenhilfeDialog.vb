@@ -26,7 +26,7 @@ Public Class RechenhilfeDialog
         _txtbox = txtbox
         Me.Text = rechnung
     End Sub
-    Private Sub InfoDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub RechenhilfeDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 
