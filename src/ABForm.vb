@@ -660,7 +660,7 @@ Public Class ABForm
 
                 ' Zahl1 / Zahl2 is a Double. Storing it in the Integer Ergebnis rounds it, which
                 ' leaves exact quotients unchanged.
-                Ergebnis = CDbl(Zahl1 / Zahl2)
+                Ergebnis = Zahl1 / Zahl2
 
 
         End Select

@@ -94,7 +94,6 @@ Public Class FormRechentafel
 
         Else
             rechenart = ""
-            rechenart = ""
             rechenzeichen = ""
 
             ' The check handlers keep at most one box ticked. With none ticked, rechenart and
@@ -135,8 +134,6 @@ Public Class FormRechentafel
         Dim rechenart As String = ""
         Dim zahlenbereich As Integer = 100
         Dim arbeitsblatt As AB_TafelForm
-        Dim ausnahmefehler As Exception
-        Dim ausnahmefehler_rechenart As Exception
 
         If checkaddition.Checked = True Then zeichen = 1
         If checksubtraktion.Checked = True Then zeichen = 2
@@ -146,7 +143,6 @@ Public Class FormRechentafel
             ' Unlike btnstart, the fallback range here is 100.
             zahlenbereich = CInt(combozahlenbereich.Text)
         Catch ex As Exception
-            ausnahmefehler = ex
         End Try
 
         Try
@@ -172,7 +168,6 @@ Public Class FormRechentafel
                     rechnungen = 5
             End Select
         Catch ex As Exception
-            ausnahmefehler_rechenart = ex
         End Try
 
         arbeitsblatt = New AB_TafelForm(rechnungen, zahlenbereich, zeichen, "Übungsblatt")

@@ -370,10 +370,9 @@ Public Class RechentafelForm
     ''' </summary>
     Private Function GetMultiplikator(zahlenbereich As Integer)
         Dim matMult As Single = 1
-        Dim intZahlenbereich As Integer = zahlenbereich
 
 
-        Select Case intZahlenbereich
+        Select Case zahlenbereich
             Case Is < 11
                 matMult = 1
             Case Is < 21
@@ -398,12 +397,9 @@ Public Class RechentafelForm
     ''' With _zahlengott the bands are tighter, so 3 gives 8 and 7 gives 4.
     ''' </summary>
     Private Function Zeitpunkte(zeit As Integer)
-        Dim boolZahlengott As Boolean = True
         Dim pkt As Integer = 0
-        Dim intZeit As Integer
         If _zahlengott = False Then
-            intZeit = zeit
-            Select Case intZeit
+            Select Case zeit
                 Case Is < 5
                     pkt = 10
                 Case Is < 8
@@ -422,9 +418,8 @@ Public Class RechentafelForm
                     pkt = 1
             End Select
 
-        ElseIf _zahlengott = boolZahlengott Then
-            intZeit = zeit
-            Select Case intZeit
+        ElseIf _zahlengott Then
+            Select Case zeit
                 Case Is < 2
                     pkt = 10
                 Case Is < 3
@@ -472,15 +467,15 @@ Public Class RechentafelForm
                     intColIndex = intColIndex + 1
                     Select Case intColIndex
                         Case 1
-                            rep1 = CInt(strTest.ToString)
+                            rep1 = CInt(strTest)
                         Case 2
-                            rep2 = CInt(strTest.ToString)
+                            rep2 = CInt(strTest)
                         Case 3
-                            rep3 = CInt(strTest.ToString)
+                            rep3 = CInt(strTest)
                         Case 4
-                            rep4 = CInt(strTest.ToString)
+                            rep4 = CInt(strTest)
                         Case 5
-                            rep5 = CInt(strTest.ToString)
+                            rep5 = CInt(strTest)
                     End Select
                 End If
             Next
@@ -510,7 +505,7 @@ Public Class RechentafelForm
                 If strTest.Trim <> "" Then
                     intRowIndex = intRowIndex + 1
                     neueZeile = dt.NewRow()
-                    neueZeile("col0") = strTest.ToString
+                    neueZeile("col0") = strTest
 
                     Select Case _rechenart
                         Case 1

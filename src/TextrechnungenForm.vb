@@ -181,9 +181,8 @@ Public Class TextrechnungenForm
     ''' quick succession from getting the same time-based seed.
     ''' </summary>
     Private Function ErzeugeZahl(Optional ByVal untergrenze As Integer = 0, Optional ByVal obergrenze As Integer = 1) As Object
-        Dim RandomGen As System.Random = _zufall
         ' return the random Integer
-        Return RandomGen.Next(untergrenze, obergrenze)
+        Return _zufall.Next(untergrenze, obergrenze)
     End Function
 
 
